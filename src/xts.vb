@@ -96,9 +96,8 @@ Module xts
                     copie_paragraphe = copie_paragraphe
                 End If
             Else
-                ' Splits on every "=". "post=a=b" leaves tableau(1) as "a", so values cannot
-                ' contain "=".
-                tableau = ligne_lu.Split(separateur)
+                ' Splits at the first "=": the key is before it, the whole rest is the value.
+                tableau = ligne_lu.Split(New Char() {separateur}, 2)
                 If copie_paragraphe.Equals("xts") Then
                     Select Case tableau(0)
                         Case "nom"
@@ -191,8 +190,6 @@ Module xts
             compteur = compteur + 1
         End While
         fichier_lu.Close()
-        ' The result is the line count minus one, and an empty file gives -1.
-        compteur = compteur - 1
         nbr_ligne = compteur
 
     End Function
