@@ -71,113 +71,113 @@ Module xts
     ''' </summary>
     Public Sub lire_xts(ByVal fichier As String)
         'partie xts
-        Dim lire_fichier As New StreamReader(fichier, System.Text.Encoding.Default)
-        Dim separateur As Char = "="c
-        Dim nbr_ligne_fichier, nbr_ligne_lu, avance As Integer
-        Dim tableau() As String
-        Dim nom_paragraphe, copie_paragraphe As String
-        Dim ligne_lu, ligne_temp As String
-        Dim l_item As ListViewItem
+        Using lire_fichier As New StreamReader(fichier, System.Text.Encoding.Default)
+            Dim separateur As Char = "="c
+            Dim nbr_ligne_fichier, nbr_ligne_lu, avance As Integer
+            Dim tableau() As String
+            Dim nom_paragraphe, copie_paragraphe As String
+            Dim ligne_lu, ligne_temp As String
+            Dim l_item As ListViewItem
 
-        nbr_ligne_lu = 0
-        nom_paragraphe = "" 'chorde vide
-        copie_paragraphe = "" 'chorde vide
-        nbr_ligne_fichier = nbr_ligne(fichier)
-        While lire_fichier.Peek() <> -1
-            ligne_lu = lire_fichier.ReadLine
-            ' A header is recognised only when "[" is the first character. Every bracket is then
-            ' stripped, so "[xts]" gives "xts".
-            If ligne_lu.IndexOf("[") = 0 Then
-                ligne_temp = ligne_lu.Replace("[", "")
-                nom_paragraphe = ligne_temp.Replace("]", "")
-                If copie_paragraphe <> nom_paragraphe Then
-                    copie_paragraphe = nom_paragraphe
-                Else
-                    copie_paragraphe = copie_paragraphe
-                End If
-            Else
-                ' Splits at the first "=": the key is before it, the whole rest is the value.
-                tableau = ligne_lu.Split(New Char() {separateur}, 2)
-                If copie_paragraphe.Equals("xts") Then
-                    Select Case tableau(0)
-                        Case "nom"
-                            ' In VB, a string compared with = to Nothing matches "", so an empty
-                            ' value leaves the field unchanged.
-                            If Not tableau(1) = Nothing Then Form1.txt_name.Text = tableau(1)
-                        Case "pseudo"
-                            If Not tableau(1) = Nothing Then Form1.txt_branding_text.Text = tableau(1)
-                        Case "licence"
-                            If Not tableau(1) = Nothing Then Form1.txt_licence.Text = tableau(1)
-                        Case "programme"
-                            If Not tableau(1) = Nothing Then Form1.txt_outfile.Text = tableau(1)
-                        Case "icone"
-                            If Not tableau(1) = Nothing Then Form1.txt_icone.Text = tableau(1)
-                        Case "image"
-                            If Not tableau(1) = Nothing Then Form1.txt_header_image.Text = tableau(1)
-                        Case "compression"
-                            If tableau(1).ToLower.Equals("zlib") Or tableau(1).ToLower.Equals("bzip2") Or tableau(1).ToLower.Equals("lzma") Then
-                                Form1.cbx_compression.Text = tableau(1)
-                            Else
-                                Form1.cbx_compression.Text = "BZip2"
-                            End If
-                        Case "presentation"
-                            If tableau(1).ToLower.Equals("moderne") Or tableau(1).ToLower.Equals("u-moderne") Then
-                                Form1.cbx_style_prog.Text = tableau(1)
-                            Else
-                                Form1.cbx_style_prog.Text = "Moderne"
-                            End If
-                        Case "desinstalle"
-                            ' Only "true" or "false" in any case are accepted. The string is then
-                            ' converted to Boolean on assignment.
-                            If tableau(1).ToLower.Equals("true") Or tableau(1).ToLower.Equals("false") Then
-                                Form1.chk_desinstalle.Checked = tableau(1)
-                            Else
-                                Form1.chk_desinstalle.Checked = False
-                            End If
-                        Case "post"
-                            If Not tableau(1) = Nothing Then
-                                Form1.chk_post.Checked = True
-                                Form1.txt_post.Text = tableau(1)
-                            Else
-                                Form1.chk_post.Checked = False
-                                Form1.txt_post.Text = ""
-                            End If
-                        Case "installme"
-                            If Not tableau(1) = Nothing Then
-                                Form1.installme = True
-                                Form1.txt_installme = tableau(1)
-                            Else
-                                Form1.installme = False
-                                Form1.txt_installme = Nothing
-                            End If
-                        Case "letrainset"
-                            Form1.le_trainset = tableau(1)
-                    End Select
-                End If
-                If copie_paragraphe.Equals("liste") Then
-                    l_item = New ListViewItem
-                    ' Case-insensitive match of the key written as "TS" by creer_xts.
-                    If tableau(0).ToLower.Equals("ts") Then
-                        l_item.Text = tableau(1)
-                        l_item.SubItems.Add("Dossier racine de TS")
-                        ' Rows are appended to whatever the list already holds.
-                        Form1.la_liste.Items.Add(l_item)
+            nbr_ligne_lu = 0
+            nom_paragraphe = "" 'chorde vide
+            copie_paragraphe = "" 'chorde vide
+            nbr_ligne_fichier = nbr_ligne(fichier)
+            While lire_fichier.Peek() <> -1
+                ligne_lu = lire_fichier.ReadLine
+                ' A header is recognised only when "[" is the first character. Every bracket is then
+                ' stripped, so "[xts]" gives "xts".
+                If ligne_lu.IndexOf("[") = 0 Then
+                    ligne_temp = ligne_lu.Replace("[", "")
+                    nom_paragraphe = ligne_temp.Replace("]", "")
+                    If copie_paragraphe <> nom_paragraphe Then
+                        copie_paragraphe = nom_paragraphe
                     Else
-                        l_item.Text = tableau(1)
-                        l_item.SubItems.Add(tableau(0))
-                        Form1.la_liste.Items.Add(l_item)
+                        copie_paragraphe = copie_paragraphe
+                    End If
+                Else
+                    ' Splits at the first "=": the key is before it, the whole rest is the value.
+                    tableau = ligne_lu.Split(New Char() {separateur}, 2)
+                    If copie_paragraphe.Equals("xts") Then
+                        Select Case tableau(0)
+                            Case "nom"
+                                ' In VB, a string compared with = to Nothing matches "", so an empty
+                                ' value leaves the field unchanged.
+                                If Not tableau(1) = Nothing Then Form1.txt_name.Text = tableau(1)
+                            Case "pseudo"
+                                If Not tableau(1) = Nothing Then Form1.txt_branding_text.Text = tableau(1)
+                            Case "licence"
+                                If Not tableau(1) = Nothing Then Form1.txt_licence.Text = tableau(1)
+                            Case "programme"
+                                If Not tableau(1) = Nothing Then Form1.txt_outfile.Text = tableau(1)
+                            Case "icone"
+                                If Not tableau(1) = Nothing Then Form1.txt_icone.Text = tableau(1)
+                            Case "image"
+                                If Not tableau(1) = Nothing Then Form1.txt_header_image.Text = tableau(1)
+                            Case "compression"
+                                If tableau(1).ToLower.Equals("zlib") Or tableau(1).ToLower.Equals("bzip2") Or tableau(1).ToLower.Equals("lzma") Then
+                                    Form1.cbx_compression.Text = tableau(1)
+                                Else
+                                    Form1.cbx_compression.Text = "BZip2"
+                                End If
+                            Case "presentation"
+                                If tableau(1).ToLower.Equals("moderne") Or tableau(1).ToLower.Equals("u-moderne") Then
+                                    Form1.cbx_style_prog.Text = tableau(1)
+                                Else
+                                    Form1.cbx_style_prog.Text = "Moderne"
+                                End If
+                            Case "desinstalle"
+                                ' Only "true" or "false" in any case are accepted. The string is then
+                                ' converted to Boolean on assignment.
+                                If tableau(1).ToLower.Equals("true") Or tableau(1).ToLower.Equals("false") Then
+                                    Form1.chk_desinstalle.Checked = tableau(1)
+                                Else
+                                    Form1.chk_desinstalle.Checked = False
+                                End If
+                            Case "post"
+                                If Not tableau(1) = Nothing Then
+                                    Form1.chk_post.Checked = True
+                                    Form1.txt_post.Text = tableau(1)
+                                Else
+                                    Form1.chk_post.Checked = False
+                                    Form1.txt_post.Text = ""
+                                End If
+                            Case "installme"
+                                If Not tableau(1) = Nothing Then
+                                    Form1.installme = True
+                                    Form1.txt_installme = tableau(1)
+                                Else
+                                    Form1.installme = False
+                                    Form1.txt_installme = Nothing
+                                End If
+                            Case "letrainset"
+                                Form1.le_trainset = tableau(1)
+                        End Select
+                    End If
+                    If copie_paragraphe.Equals("liste") Then
+                        l_item = New ListViewItem
+                        ' Case-insensitive match of the key written as "TS" by creer_xts.
+                        If tableau(0).ToLower.Equals("ts") Then
+                            l_item.Text = tableau(1)
+                            l_item.SubItems.Add("Dossier racine de TS")
+                            ' Rows are appended to whatever the list already holds.
+                            Form1.la_liste.Items.Add(l_item)
+                        Else
+                            l_item.Text = tableau(1)
+                            l_item.SubItems.Add(tableau(0))
+                            Form1.la_liste.Items.Add(l_item)
+                        End If
                     End If
                 End If
-            End If
 
-            nbr_ligne_lu += 1
-            avance = Int(nbr_ligne_lu * 100 / nbr_ligne_fichier)
-            If avance > 100 Then avance = 100
-            Form1.progresse.Value = avance
+                nbr_ligne_lu += 1
+                avance = Int(nbr_ligne_lu * 100 / nbr_ligne_fichier)
+                If avance > 100 Then avance = 100
+                Form1.progresse.Value = avance
 
-        End While
-        Form1.progresse.Value = 0
-        lire_fichier.Close()
+            End While
+            Form1.progresse.Value = 0
+        End Using
     End Sub
     Public Function nbr_ligne(ByVal fichier As String)
         'compte le nbr de ligne d'un fichier
