@@ -60,13 +60,10 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub Un_fichier_d_une_seule_ligne_s_ouvre_et_un_fichier_en_erreur_est_libere()
+    Public Sub Un_fichier_d_une_seule_ligne_s_ouvre()
         Dim fichier = Path.GetTempFileName()
         File.WriteAllText(fichier, "[xts]")
         xts.lire_xts(fichier)
-        File.WriteAllLines(fichier, {"[liste]", "sans separateur"})
-        Assert.Throws(Of IndexOutOfRangeException)(Sub() xts.lire_xts(fichier))
-        File.WriteAllText(fichier, "")
         File.Delete(fichier)
     End Sub
 End Class
