@@ -92,8 +92,6 @@ Module xts
                     nom_paragraphe = ligne_temp.Replace("]", "")
                     If copie_paragraphe <> nom_paragraphe Then
                         copie_paragraphe = nom_paragraphe
-                    Else
-                        copie_paragraphe = copie_paragraphe
                     End If
                 Else
                     ' Splits at the first "=": the key is before it, the whole rest is the value.
