@@ -76,7 +76,7 @@ Module xts
             Dim nbr_ligne_fichier, nbr_ligne_lu, avance As Integer
             Dim tableau() As String
             Dim nom_paragraphe, copie_paragraphe As String
-            Dim ligne_lu, ligne_temp As String
+            Dim ligne_lu As String
             Dim l_item As ListViewItem
 
             nbr_ligne_lu = 0
@@ -88,8 +88,7 @@ Module xts
                 ' A header is recognised only when "[" is the first character. Every bracket is then
                 ' stripped, so "[xts]" gives "xts".
                 If ligne_lu.IndexOf("[") = 0 Then
-                    ligne_temp = ligne_lu.Replace("[", "")
-                    nom_paragraphe = ligne_temp.Replace("]", "")
+                    nom_paragraphe = ligne_lu.Replace("[", "").Replace("]", "")
                     If copie_paragraphe <> nom_paragraphe Then
                         copie_paragraphe = nom_paragraphe
                     End If
