@@ -50,7 +50,7 @@ Module xts
         ' When empty, no letrainset line is written, so loading keeps whatever value Form1 already
         ' holds.
         If Not Form1.le_trainset.Length = 0 Then
-            nouveau_fichier.WriteLine("letrainset=" & Form1.le_trainset.ToString)
+            nouveau_fichier.WriteLine("letrainset=" & Form1.le_trainset)
         End If
         'écriture des fichiers
         nouveau_fichier.WriteLine("[liste]")
